@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' One class: each test sets the process's working folder, where Form1's Windows paths are plain file names.
 Public Class Form1Tests
 	Implements IDisposable
@@ -9,15 +7,14 @@ Public Class Form1Tests
 	Private form As Form1
 
 	' A new Form1, shown as the program shows it, in a fresh working folder holding the one file given.
-	Private Function Start(fileName As String) As Form1
+	Private Sub Start(fileName As String)
 		Directory.SetCurrentDirectory(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
 		File.WriteAllText(fileName, "127.0.0.1 ads.example.com")
 		Dim stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
 		Environment.SetEnvironmentVariable("PATH", stubs & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
 		form = New Form1()
 		form.Show()
-		Return form
-	End Function
+	End Sub
 
 	Public Sub Dispose() Implements IDisposable.Dispose
 		form.Dispose()
