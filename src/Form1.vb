@@ -14,9 +14,13 @@ Friend Class Form1
 	Private Sub disableButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles disableButton.Click
 		Dim Path1 As String = "C:\WINDOWS\system32\drivers\etc\HOSTS"
 		Dim Path2 As String = "C:\WINDOWS\system32\drivers\etc\HOSTS.off"
-		' This button is enabled only when the last check found HOSTS present; Rename raises an
-		' error if HOSTS.off already exists.
-		Rename(Path1, Path2)
+		' This button is enabled only when the last check found HOSTS present; if Rename fails (as when
+		' HOSTS.off already exists), the error is reported and the files stay as they are.
+		Try
+			Rename(Path1, Path2)
+		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+		End Try
 		' Re-read the disk so the label and buttons follow the actual file.
 		Call Check_Status()
 	End Sub
@@ -24,7 +28,11 @@ Friend Class Form1
 	Private Sub enableButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles enableButton.Click
 		Dim Path1 As String = "C:\WINDOWS\system32\drivers\etc\HOSTS.off"
 		Dim Path2 As String = "C:\WINDOWS\system32\drivers\etc\HOSTS"
-		Rename(Path1, Path2)
+		Try
+			Rename(Path1, Path2)
+		Catch ex As Exception
+			MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+		End Try
 		Call Check_Status()
 	End Sub
 

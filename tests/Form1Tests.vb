@@ -45,6 +45,22 @@ Public Class Form1Tests
 		form.disableButton.PerformClick()
 		Assert.True(File.Exists(HostsOff))
 		Assert.Equal("Disabled", form.statusText.Text)
+		' A leftover HOSTS.off: the failed rename is reported in a message box, which is closed here.
+		form.Dispose()
+		Start(Hosts)
+		File.WriteAllText(HostsOff, "leftover")
+		Dim reported As String = Nothing
+		Dim closer As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+		AddHandler closer.Tick, Sub()
+			For Each shown As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+				If shown IsNot form Then reported = shown.Text : shown.Close() : Exit For
+			Next
+		End Sub
+		form.disableButton.PerformClick()
+		closer.Dispose()
+		Assert.NotNull(reported)
+		Assert.Equal("leftover", File.ReadAllText(HostsOff))
+		Assert.Equal("Enabled", form.statusText.Text)
 	End Sub
 
 	<Fact>
