@@ -41,9 +41,9 @@ Friend Class Form1
 
 	Private Sub Check_Status()
 		If FileExists("C:\WINDOWS\system32\drivers\etc\HOSTS") Then
-			statusText.Text = CType("Enabled", String)
+			statusText.Text = "Enabled"
 		Else
-			statusText.Text = CType("Disabled", String)
+			statusText.Text = "Disabled"
 		End If
 		' Button state is keyed off the text just written above, so the "Enabled" wording must
 		' match in both places.
