@@ -74,7 +74,6 @@ Friend Class Form1
 	End Sub
 
 	Private Sub editButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editButton.Click
-		Dim x As Double
 		Dim filePath As String
 		' When blocking is off, the entries live in the renamed copy.
 		If statusText.Text = "Disabled" Then
@@ -84,6 +83,6 @@ Friend Class Form1
 		End If
 		Dim notepadPath As String = "C:\WINDOWS\notepad.exe"
 		' The path is passed unquoted, so it must contain no spaces.
-		x = Shell(notepadPath & " " & filePath, AppWinStyle.NormalFocus)
+		Shell(notepadPath & " " & filePath, AppWinStyle.NormalFocus)
 	End Sub
 End Class
